@@ -217,6 +217,8 @@ Partial Public Class Form1
 
         readline()
 
+        If didread = False Then Exit Sub
+
         evaluate()
 
     End Sub
