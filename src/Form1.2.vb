@@ -255,6 +255,10 @@ Partial Public Class Form1
         Hours.Enabled = False
         Minutes.Enabled = False
         Seconds.Enabled = False
+        ' Each MSB box goes back to "-", and its own handler puts 16 back in its msbA slot.
+        For Each msb As ComboBox In {S_SatFix, S_FMCM, S_Hdg, S_HdgH, S_Speed, S_Ubat, S_Ubec, S_altD, S_altP, S_Dist, S_Vario, S_LON, S_LAT, S_rTime, S_Roll, S_Pitch}
+            msb.Text = "-"
+        Next
 
         ' This keeps the firmware and enabler numbers so they can be written back when saving.
         FWnumber = v(11)
