@@ -97,8 +97,9 @@ Partial Public Class Form1
                     theStreamReader.Close()
                     theFileStream.Close()
                 End Using
-            Catch ex As AccessViolationException
+            Catch ex As IOException
                 MsgBox("Cannot read from " & theFileName)
+                Exit Sub
             End Try
 
             didread = True
