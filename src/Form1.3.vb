@@ -37,9 +37,8 @@ Partial Public Class Form1
         ' The first filter entry names the file expected in the card root. The second allows any
         ' .txt file.
         SaveCFG.Filter = "JLog [<SD>:\\]C2Tconfig.txt|C2Tconfig.txt|Textdateien (text files)|*.txt"
-        ' If the dialog is cancelled, FileName keeps its previous value. An empty name makes the
-        ' FileStream constructor throw, which ends in the Catch message.
-        SaveCFG.ShowDialog()
+        ' If the dialog is cancelled, nothing is written.
+        If SaveCFG.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim tmpname As String = SaveCFG.FileName
 
         Try
