@@ -380,8 +380,8 @@ Partial Public Class Form1
 
         If v(4) < 0 Then
             flagn = True
-            ' A negative value is split as its magnitude, and only the hundreds digit gets the
-            ' sign back. For example, -157 shows as -1, 5, 7.
+            ' A negative value is split as its magnitude, and the hundreds digit gets the sign
+            ' back. For example, -157 shows as -1, 5, 7.
             v(4) *= -1
         End If
 
@@ -409,6 +409,12 @@ Partial Public Class Form1
         If flagn = True Then
             mdi2 *= -1
             MD0.Value = mdi2
+            ' From -1 to -99 the hundreds digit is 0 and cannot hold the sign, so tens and units
+            ' take it instead: -57 shows as 0, -5, -7.
+            If mdi2 = 0 Then
+                MD00.Value *= -1
+                MD000.Value *= -1
+            End If
         End If
 
         Dim ubat0i, ubat0r As Integer

@@ -71,6 +71,8 @@ Partial Public Class Form1
         ' MD0 carries the hundreds and the sign. When it is negative, tens and units are
         ' subtracted so they add to the magnitude. Example: MD0 = -1, MD00 = 2, MD000 = 5 gives
         ' -100 - 20 - 5 = -125. With MD0 = 1 it gives 125.
+        ' From -1 to -99 MD0 is 0 and tens and units carry the sign, so adding them gives the
+        ' value: 0, -5, -7 gives -57.
         If MD0.Value >= 0 Then
             MD = MD0.Value * 100 + MD00.Value * 10 + MD000.Value
         Else

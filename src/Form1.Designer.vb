@@ -194,6 +194,7 @@ Partial Class Form1
         'MD00
         '
         Me.MD00.Location = New System.Drawing.Point(124, 192)
+        Me.MD00.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.MD00.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.MD00.Size = New System.Drawing.Size(36, 20)
         '
@@ -206,6 +207,7 @@ Partial Class Form1
         'MD000
         '
         Me.MD000.Location = New System.Drawing.Point(170, 192)
+        Me.MD000.Minimum = New Decimal(New Integer() {9, 0, 0, -2147483648})
         Me.MD000.Maximum = New Decimal(New Integer() {9, 0, 0, 0})
         Me.MD000.Size = New System.Drawing.Size(36, 20)
         '
