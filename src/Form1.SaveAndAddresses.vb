@@ -211,13 +211,13 @@ Partial Public Class Form1
         If C0 = True Then C0 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_SatFix.Text)
-        ' Val("-") yields 0, which would collide with address 0, so the "-" choice is forced to
-        ' &H10 (16) after Val. 16 is the marker for "no address".
-        If S_SatFix.Text = "-" Then ab16 = &H10
+        ' Val("-") yields 0, which would collide with address 0, so the "-" choice is forced to 16
+        ' after Val. 16 is the marker for "no address".
+        If S_SatFix.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             ' Address 0 only triggers a warning. It is still stored if no other item holds it.
             Beep() : MsgBox("SatFix: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
@@ -226,7 +226,7 @@ Partial Public Class Form1
         For i = 0 To 15
             ' Unassigned items all hold 16, so 16 is exempt from the uniqueness test and any
             ' number of items may stay unassigned.
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("SatFix: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -250,15 +250,15 @@ Partial Public Class Form1
         If C1 = True Then C1 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_FMCM.Text)
-        If S_FMCM.Text = "-" Then ab16 = &H10
+        If S_FMCM.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("FMCM: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("FMCM: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -280,15 +280,15 @@ Partial Public Class Form1
         If C2 = True Then C2 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_Hdg.Text)
-        If S_Hdg.Text = "-" Then ab16 = &H10
+        If S_Hdg.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("Hdg: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Hdg: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -310,15 +310,15 @@ Partial Public Class Form1
         If C3 = True Then C3 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_HdgH.Text)
-        If S_HdgH.Text = "-" Then ab16 = &H10
+        If S_HdgH.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("HdgH: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("HdgH: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -340,15 +340,15 @@ Partial Public Class Form1
         If C4 = True Then C4 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_Speed.Text)
-        If S_Speed.Text = "-" Then ab16 = &H10
+        If S_Speed.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("Speed: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Speed: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -370,15 +370,15 @@ Partial Public Class Form1
         If C5 = True Then C5 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_Ubat.Text)
-        If S_Ubat.Text = "-" Then ab16 = &H10
+        If S_Ubat.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("Ubat: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Ubat: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -400,15 +400,15 @@ Partial Public Class Form1
         If C6 = True Then C6 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_Ubec.Text)
-        If S_Ubec.Text = "-" Then ab16 = &H10
+        If S_Ubec.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("Ubec: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Ubec: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -430,15 +430,15 @@ Partial Public Class Form1
         If C7 = True Then C7 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_altD.Text)
-        If S_altD.Text = "-" Then ab16 = &H10
+        If S_altD.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("altD: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("altD: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -460,15 +460,15 @@ Partial Public Class Form1
         If C8 = True Then C8 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_altP.Text)
-        If S_altP.Text = "-" Then ab16 = &H10
+        If S_altP.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("altP: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("altP: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -490,15 +490,15 @@ Partial Public Class Form1
         If C9 = True Then C9 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_Dist.Text)
-        If S_Dist.Text = "-" Then ab16 = &H10
+        If S_Dist.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("Dist: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Dist: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -520,15 +520,15 @@ Partial Public Class Form1
         If C10 = True Then C10 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_Vario.Text)
-        If S_Vario.Text = "-" Then ab16 = &H10
+        If S_Vario.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("Vario: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Vario: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -550,15 +550,15 @@ Partial Public Class Form1
         If C11 = True Then C11 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_LON.Text)
-        If S_LON.Text = "-" Then ab16 = &H10
+        If S_LON.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("LON: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("LON: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -580,15 +580,15 @@ Partial Public Class Form1
         If C12 = True Then C12 = False : Exit Sub
         Dim ab16 As Integer
         ab16 = Val(S_LAT.Text)
-        If S_LAT.Text = "-" Then ab16 = &H10
+        If S_LAT.Text = "-" Then ab16 = 16
         Dim alreadydefined As Boolean
         alreadydefined = False
 
-        If ab16 = &H0 Then
+        If ab16 = 0 Then
             Beep() : MsgBox("LAT: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> &H10 Then
+            If ab16 <> 16 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("LAT: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
