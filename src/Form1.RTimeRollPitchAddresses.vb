@@ -13,7 +13,7 @@ Partial Public Class Form1
             ' Val("-") is 0, so this must run before the zero check or choosing "-" would raise
             ' the address 0 warning.
             If S_rTime.Text = "-" Then ad = 16
-            Dim c As Boolean = False
+            Dim alreadydefined As Boolean = False
             ' Only a warning; address 0 is still stored when no other sensor holds it.
             If ad = 0 Then
                 Beep()
@@ -25,19 +25,19 @@ Partial Public Class Form1
                     If msbA(x) = ad Then ' Address is already assigned!
                         Beep()
                         MsgBox("rTime: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!")
-                        c = True
+                        alreadydefined = True
                     End If
                 End If
             Next
-            If c = False Then
+            If alreadydefined = False Then
                 msbA(13) = ad
             Else
                 ' Set before changing Text, since that change fires this handler again.
                 C13 = True
                 ' Puts back the last accepted address, e.g. 16 becomes "-".
-                Dim a As String = msbA(13).ToString()
-                If a = "16" Then a = "-"
-                S_rTime.Text = a
+                Dim abx As String = msbA(13).ToString()
+                If abx = "16" Then abx = "-"
+                S_rTime.Text = abx
             End If
         End If
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class Form1
             ' Same rules as rTime, using slot 14 and flag C14.
             Dim ad As Integer = Val(S_Roll.Text)
             If S_Roll.Text = "-" Then ad = 16
-            Dim c As Boolean = False
+            Dim alreadydefined As Boolean = False
             If ad = 0 Then
                 Beep()
                 MsgBox("Roll: Most receivers use address 0 by itself to put LQI on the bus.")
@@ -59,17 +59,17 @@ Partial Public Class Form1
                     If msbA(x) = ad Then ' Address is already assigned!
                         Beep()
                         MsgBox("Roll: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!")
-                        c = True
+                        alreadydefined = True
                     End If
                 End If
             Next
-            If c = False Then
+            If alreadydefined = False Then
                 msbA(14) = ad
             Else
                 C14 = True
-                Dim a As String = msbA(14).ToString()
-                If a = "16" Then a = "-"
-                S_Roll.Text = a
+                Dim abx As String = msbA(14).ToString()
+                If abx = "16" Then abx = "-"
+                S_Roll.Text = abx
             End If
         End If
     End Sub
@@ -81,7 +81,7 @@ Partial Public Class Form1
             ' Same rules, using slot 15 and flag C15.
             Dim ad As Integer = Val(S_Pitch.Text)
             If S_Pitch.Text = "-" Then ad = 16
-            Dim c As Boolean = False
+            Dim alreadydefined As Boolean = False
             If ad = 0 Then
                 Beep()
                 MsgBox("Pitch: Most receivers use address 0 by itself to put LQI on the bus.")
@@ -91,17 +91,17 @@ Partial Public Class Form1
                     If msbA(x) = ad Then ' Address is already assigned!
                         Beep()
                         MsgBox("Pitch: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!")
-                        c = True
+                        alreadydefined = True
                     End If
                 End If
             Next
-            If c = False Then
+            If alreadydefined = False Then
                 msbA(15) = ad
             Else
                 C15 = True
-                Dim a As String = msbA(15).ToString()
-                If a = "16" Then a = "-"
-                S_Pitch.Text = a
+                Dim abx As String = msbA(15).ToString()
+                If abx = "16" Then abx = "-"
+                S_Pitch.Text = abx
             End If
         End If
     End Sub
