@@ -21,7 +21,7 @@ Partial Public Class Form1
             End If
             For x As Integer = 0 To 15
                 ' 16 lies outside 0 to 15, so any number of sensors can be unassigned at once.
-                If ad <> 16 Then ' no need
+                If ad <> 16 And x <> 13 Then ' no need
                     If msbA(x) = ad Then ' Address is already assigned!
                         Beep()
                         MsgBox("rTime: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!")
@@ -55,7 +55,7 @@ Partial Public Class Form1
                 MsgBox("Roll: Most receivers use address 0 by itself to put LQI on the bus.")
             End If
             For x As Integer = 0 To 15
-                If ad <> 16 Then ' no need
+                If ad <> 16 And x <> 14 Then ' no need
                     If msbA(x) = ad Then ' Address is already assigned!
                         Beep()
                         MsgBox("Roll: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!")
@@ -87,7 +87,7 @@ Partial Public Class Form1
                 MsgBox("Pitch: Most receivers use address 0 by itself to put LQI on the bus.")
             End If
             For x As Integer = 0 To 15
-                If ad <> 16 Then ' no need
+                If ad <> 16 And x <> 15 Then ' no need
                     If msbA(x) = ad Then ' Address is already assigned!
                         Beep()
                         MsgBox("Pitch: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!")

@@ -221,12 +221,12 @@ Partial Public Class Form1
             ' Address 0 only triggers a warning. It is still stored if no other item holds it.
             Beep() : MsgBox("SatFix: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
-        ' All 16 slots of msbA are searched, including this item's own slot 0, so msbA must hold
-        ' at least 16 entries.
+        ' All 16 slots of msbA but this item's own slot 0 are searched, so msbA must hold at least
+        ' 16 entries, and picking the address the box already holds is no clash.
         For i = 0 To 15
             ' Unassigned items all hold 16, so 16 is exempt from the uniqueness test and any
             ' number of items may stay unassigned.
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 0 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("SatFix: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -258,7 +258,7 @@ Partial Public Class Form1
             Beep() : MsgBox("FMCM: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 1 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("FMCM: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -288,7 +288,7 @@ Partial Public Class Form1
             Beep() : MsgBox("Hdg: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 2 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Hdg: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -318,7 +318,7 @@ Partial Public Class Form1
             Beep() : MsgBox("HdgH: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 3 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("HdgH: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -348,7 +348,7 @@ Partial Public Class Form1
             Beep() : MsgBox("Speed: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 4 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Speed: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -378,7 +378,7 @@ Partial Public Class Form1
             Beep() : MsgBox("Ubat: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 5 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Ubat: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -408,7 +408,7 @@ Partial Public Class Form1
             Beep() : MsgBox("Ubec: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 6 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Ubec: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -438,7 +438,7 @@ Partial Public Class Form1
             Beep() : MsgBox("altD: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 7 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("altD: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -468,7 +468,7 @@ Partial Public Class Form1
             Beep() : MsgBox("altP: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 8 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("altP: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -498,7 +498,7 @@ Partial Public Class Form1
             Beep() : MsgBox("Dist: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 9 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Dist: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -528,7 +528,7 @@ Partial Public Class Form1
             Beep() : MsgBox("Vario: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 10 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("Vario: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -558,7 +558,7 @@ Partial Public Class Form1
             Beep() : MsgBox("LON: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 11 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("LON: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
@@ -588,7 +588,7 @@ Partial Public Class Form1
             Beep() : MsgBox("LAT: Most receivers use address 0 by itself to put LQI on the bus.")
         End If
         For i = 0 To 15
-            If ab16 <> 16 Then
+            If ab16 <> 16 And i <> 12 Then
                 If msbA(i) = ab16 Then Beep() : MsgBox("LAT: MSB address already assigned, use a different address or reconfigure the address assignment of the item which occupies this address currently!") : alreadydefined = True
             End If
         Next i
